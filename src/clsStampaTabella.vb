@@ -137,6 +137,19 @@ Partial Public Class clsStampaTabella
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Tabella di nRighe righe alte hRighe a partire da Left/Top: il contorno racchiude solo
+    ''' l'intestazione e quelle righe, Height non conta.
+    ''' </summary>
+    Public Sub New(ByVal Left As Integer, ByVal Top As Integer, ByVal Width As Integer, ByVal Height As Integer,
+                   ByVal bIntestazione As Boolean, ByVal hIntestazione As Integer,
+                   ByVal hRighe As Integer, ByVal nRighe As Integer,
+                   ByVal LColonnePerc As Double(),
+                   ByVal Linee As eLineeTabellaStampa)
+        Me.New(New Rectangle(Left, Top, Width, If(bIntestazione, hIntestazione, 0) + nRighe * hRighe),
+               bIntestazione, hIntestazione, hRighe, LColonnePerc, Linee)
+    End Sub
+
     Public ReadOnly Property LarghColonnePerc As Double()
         Get
             Return mLarghColonnePerc
