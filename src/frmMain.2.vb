@@ -610,7 +610,7 @@ Partial Public Class frmMain
             Dim strEstensione As String
             strEstensione = "gros"
             If SaveAs(strEstensione, filename, sCurPath, "") Then
-                sCurPath = Strings.Left(filename, InStrRev(filename, "\") - 1)
+                sCurPath = Strings.Left(filename, InStrRev(filename, IO.Path.DirectorySeparatorChar) - 1)
                 gsFicor = filename
             End If
         End If
@@ -632,7 +632,7 @@ Partial Public Class frmMain
 
 
         If SaveAs(strEstensione, filename, sCurPath, "") Then
-            sCurPath = Strings.Left(filename, InStrRev(filename, "\") - 1)
+            sCurPath = Strings.Left(filename, InStrRev(filename, IO.Path.DirectorySeparatorChar) - 1)
             gsFicor = filename
         End If
 
@@ -670,7 +670,7 @@ Partial Public Class frmMain
 
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 gsFicor = .FileName
-                .InitialDirectory = Strings.Left(gsFicor, InStrRev(gsFicor, "\") - 1)
+                .InitialDirectory = Strings.Left(gsFicor, InStrRev(gsFicor, IO.Path.DirectorySeparatorChar) - 1)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Return gsFicor
             Else
