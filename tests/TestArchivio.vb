@@ -1,0 +1,99 @@
+Imports System.IO
+Imports System.Reflection
+Imports DalnoLia
+
+Public Class TestArchivio
+
+    <Fact>
+    Public Sub LoStratoDatiLeggeEScriveLeTabelle()
+        NuovoCalcolo()
+        Dim copia As String = Path.GetTempFileName()
+        File.Copy(gsNomeDb.Replace("\", Path.DirectorySeparatorChar), copia, True)
+        Dim db As New clsDb(copia, "DB_PASSWORD")
+        Assert.True(db.ConnectionStateOpen)
+
+        Dim rs = db.GetInsiemeEPrimoRecord("SELECT * FROM FIG1ICC")
+        Assert.Equal(1.0, CDbl(rs.GetValue(1)))
+        Assert.Equal(20.0, CDbl(rs.GetValue(rs.FieldCount - 1)))
+        rs.Close()
+        Assert.Equal(18, db.Contarecord("FIG1ICC", ""))
+        Assert.Equal(0.4207, CDbl(db.GetValue("SELECT C3 FROM FIG1ICC WHERE BD = 10", "C3")), 4)
+
+        Dim t As DataTable = db.GetTable("SELECT BD, C3 FROM FIG1ICC WHERE BD = 10")
+        t.Rows(0)("C3") = 0.5
+        Assert.True(db.PutTable(t, "FIG1ICC", "BD"))
+        Assert.Equal(0.5, CDbl(db.GetValue("SELECT C3 FROM FIG1ICC WHERE BD = 10", "C3")), 4)
+        db.ChiudiConnessione()
+        File.Delete(copia)
+    End Sub
+
+    <Fact>
+    Public Sub UnArchivioMancanteNonSiApre()
+        Dim db As clsDb = Nothing
+        Dim avviso = RispondeAlMessaggio(Sub() db = New clsDb(Path.Combine(Path.GetTempPath(), "manca.mdb"), ""), DialogResult.OK)
+        Assert.NotNull(avviso)
+        Assert.False(db.ConnectionStateOpen)
+        Assert.Equal("", db.GetValue("SELECT C3 FROM FIG1ICC", "C3"))
+    End Sub
+
+    <Fact>
+    Public Sub UnCalcoloSalvatoSiRilegge()
+        Dim f = NuovoCalcolo()
+        f.txtCliente.Text = "Rossi"
+        f.txtH.Text = "80"
+        f.txtB.Text = "10"
+        f.RadioButtonAl.Checked = True
+        f.NumericUpDown1.Value = 2
+        f.txtd1.Text = "12"
+        f.txtInterassi.Text = "250"
+        f.txtInterasseSupporti.Text = "900"
+        f.opt3supp.Checked = True
+        gsFicor = Path.Combine(Path.GetTempPath(), "prova.gros")
+        SalvaProgetto()
+
+        Dim g = NuovoCalcolo()
+        g.NuovoToolStripMenuItem.PerformClick()
+        Assert.Equal("", g.txtCliente.Text)
+        Assert.True(Leggi())
+        g.RiempiCampi()
+        Assert.Equal("Rossi", g.txtCliente.Text)
+        Assert.Equal(80, ValVirg(g.txtH.Text))
+        Assert.Equal(12, ValVirg(g.txtd1.Text))
+        Assert.Equal(900, ValVirg(g.txtInterasseSupporti.Text))
+        Assert.True(g.RadioButtonAl.Checked)
+        Assert.Equal(2, g.NumericUpDown1.Value)
+        Assert.True(g.opt3supp.Checked)
+        Assert.True(g_Salvato)
+    End Sub
+
+    <Fact>
+    Public Sub UnAltroFileVieneRifiutato()
+        NuovoCalcolo().txtCliente.Text = "Bianchi"
+        gsFicor = Path.Combine(Path.GetTempPath(), "altro.gros")
+        SalvaProgetto()
+        ' Another program's header: "MILELIA" becomes "XILELIA".
+        Dim dati = File.ReadAllBytes(gsFicor)
+        dati(2) = AscW("X"c)
+        File.WriteAllBytes(gsFicor, dati)
+        Dim esito As Boolean = True
+        Dim avviso = RispondeAlMessaggio(Sub() esito = Leggi(), DialogResult.OK)
+        Assert.Equal("File non compatibile", avviso)
+        Assert.False(esito)
+        Assert.Equal("Bianchi", g_Cliente)
+    End Sub
+
+    <Fact>
+    Public Sub UscireChiedeDiSalvare()
+        Dim f = NuovoCalcolo()
+        f.txtFrequenza.Text = "60"
+        Dim chiusura As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Dim chiude = GetType(Form).GetMethod("OnFormClosing", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim domanda = RispondeAlMessaggio(Sub() chiude.Invoke(f, {chiusura}), DialogResult.Cancel)
+        Assert.Equal("Salvare il calcolo prima di chiudere ?", domanda)
+        Assert.True(chiusura.Cancel)
+        chiusura = New FormClosingEventArgs(CloseReason.UserClosing, False)
+        RispondeAlMessaggio(Sub() chiude.Invoke(f, {chiusura}), DialogResult.No)
+        Assert.False(chiusura.Cancel)
+    End Sub
+
+End Class
