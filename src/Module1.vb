@@ -455,7 +455,7 @@ Module Module1
         If kfreq < 0.05 Then
             Vr = 1.8
         ElseIf kfreq < 1.0 Then
-            Vr = 1.0 + 0.615 * Math.Log10(kfreq)
+            Vr = 1.0 - 0.615 * Math.Log10(kfreq)
         Else
             Vr = 1.0
         End If
@@ -482,7 +482,7 @@ Module Module1
             If krfreq < 0.05 Then
                 Vrs = 1.8
             ElseIf krfreq < 1.0 Then
-                Vrs = 1.0 + 0.615 * Math.Log10(krfreq)
+                Vrs = 1.0 - 0.615 * Math.Log10(krfreq)
             Else
                 Vrs = 1.0
             End If

@@ -106,8 +106,8 @@ Public Class TestCalcolo
     ''' 100 x 10 mm copper, vertical, 50 Hz, Icw 25 kA three-phase (Ipk 53 kA as the program sets
     ''' it), a = 200 mm, L = 1000 mm on two supports. By hand: Fm = 0.2 * 53² * 1000 / 200 * 0.87
     ''' = 2443.8 N; J = 10³ * 100 / 12 mm⁴, m = 8.9 kg/m, fc = 1.57 * sqrt(1.1e11 * J * 1e-12 / m)
-    ''' = 15.93 Hz; fc/f = 0.3187 and kp = 1.4 give VF = 1.0033, Vσ = 0.9152, Vr = 0.6946; then
-    ''' Fd = VF * Vr * 0.5 * Fm = 851.5 N and σm = Vσ * Vr * Fm * L / (8 * 1666.7) = 116.5 N/mm².
+    ''' = 15.93 Hz; fc/f = 0.3187 and kp = 1.4 give VF = 1.0033, Vσ = 0.9152, Vr = 1.3054; then
+    ''' Fd = VF * Vr * 0.5 * Fm = 1600.4 N and σm = Vσ * Vr * Fm * L / (8 * 1666.7) = 219.0 N/mm².
     ''' </summary>
     <Fact>
     Public Sub RisultatiDiUnConduttorePerFase()
@@ -127,9 +127,9 @@ Public Class TestCalcolo
 
         Assert.Equal("2444", f.lblFm.Text)
         Assert.InRange(gfreqc, 15.9, 15.97)
-        Assert.InRange(gFd1, 851, 852)
-        Assert.InRange(gFd2, 851, 852)
-        Assert.InRange(gSigmam, 116.2, 116.8)
+        Assert.InRange(gFd1, 1599.5, 1601.5)
+        Assert.InRange(gFd2, 1599.5, 1601.5)
+        Assert.InRange(gSigmam, 218.6, 219.4)
         Assert.Equal(0, gSigmas)
         Assert.Equal("Positivo", f.lblOk1.Text)
         Assert.Equal("Positivo", f.lblOk3.Text)
@@ -219,6 +219,13 @@ Public Class TestCalcolo
         Assert.Equal(1.8, Vr, 3)
         Assert.Equal(1, Vsigmas)
         Assert.Equal(1, Vrs)
+
+        ' Below a ratio of 1 the factors grow towards 1.8 as the ratio falls.
+        gfreqc = 25
+        gfreqcs = 25
+        calc_V(VF, Vsigma, Vsigmas, Vr, Vrs)
+        Assert.Equal(1 - 0.615 * Math.Log10(0.5), Vr, 3)
+        Assert.Equal(1 - 0.615 * Math.Log10(0.5), Vrs, 3)
     End Sub
 
 End Class
