@@ -711,9 +711,9 @@ Module Module1
             Else
                 fdlg.FileName = fi
             End If
-            ' Any name still containing "*" is treated as no file chosen. fi is returned ByRef.
-            fdlg.ShowDialog()
-            fi = fdlg.FileName
+            ' A cancelled dialog, or a name still containing "*", is treated as no file chosen. fi
+            ' is returned ByRef.
+            If fdlg.ShowDialog() = DialogResult.OK Then fi = fdlg.FileName Else fi = ""
             If (fi = "") Or (InStr(fi, "*") > 0) Then
                 SaveAs = False
             Else

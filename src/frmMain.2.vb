@@ -16,6 +16,8 @@ Partial Public Class frmMain
 
             ElseIf Risposta = MsgBoxResult.Yes Then
                 Salva()
+                ' No file chosen: nothing was saved, so the window stays open.
+                e.Cancel = Not g_Salvato
             End If
         End If
     End Sub

@@ -589,6 +589,8 @@ Partial Public Class frmMain
             End If
             If rsp = MsgBoxResult.Yes Then
                 Salva()
+                ' No file chosen: nothing was saved, so the calculation stays.
+                If Not g_Salvato Then Exit Sub
             End If
         End If
 

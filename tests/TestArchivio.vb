@@ -48,6 +48,13 @@ Public Class TestArchivio
         f.txtInterassi.Text = "250"
         f.txtInterasseSupporti.Text = "900"
         f.opt3supp.Checked = True
+        f.optDistanziatoriSi.Checked = True
+        f.opt3dist.Checked = True
+        ' A cancelled file dialog chooses no file, even when a name was proposed.
+        Dim nome As String = "prova.gros"
+        Dim scelto As Boolean = True
+        RispondeAlMessaggio(Sub() scelto = SaveAs("gros", nome, ""), DialogResult.Cancel, "DialogForm")
+        Assert.False(scelto)
         gsFicor = Path.Combine(Path.GetTempPath(), "prova.gros")
         SalvaProgetto()
 
@@ -94,6 +101,12 @@ Public Class TestArchivio
         chiusura = New FormClosingEventArgs(CloseReason.UserClosing, False)
         RispondeAlMessaggio(Sub() chiude.Invoke(f, {chiusura}), DialogResult.No)
         Assert.False(chiusura.Cancel)
+        ' Yes, then no file chosen: nothing is saved, so the window stays open.
+        gsFicor = ""
+        chiusura = New FormClosingEventArgs(CloseReason.UserClosing, False)
+        RispondeAlMessaggio(Sub() RispondeAlMessaggio(Sub() chiude.Invoke(f, {chiusura}), DialogResult.Cancel, "DialogForm"), DialogResult.Yes)
+        Assert.True(chiusura.Cancel)
+        Assert.False(g_Salvato)
     End Sub
 
 End Class

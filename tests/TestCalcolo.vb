@@ -14,6 +14,10 @@ Public Class TestCalcolo
         Dim domanda = RispondeAlMessaggio(Sub() f.NuovoToolStripMenuItem.PerformClick(), DialogResult.Cancel)
         Assert.Equal("Salvare il calcolo prima di iniziarne uno nuovo ?", domanda)
         Assert.Equal("Rossi", f.txtCliente.Text)
+        ' Yes, then no file chosen: the calculation stays.
+        gsFicor = ""
+        RispondeAlMessaggio(Sub() RispondeAlMessaggio(Sub() f.NuovoToolStripMenuItem.PerformClick(), DialogResult.Cancel, "DialogForm"), DialogResult.Yes)
+        Assert.Equal("Rossi", f.txtCliente.Text)
 
         RispondeAlMessaggio(Sub() f.NewToolStripButton.PerformClick(), DialogResult.No)
         Assert.Equal("", f.txtCliente.Text)
