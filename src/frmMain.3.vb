@@ -86,6 +86,9 @@ Partial Public Class frmMain
         ' boxes are written only if already visible, so a hidden box keeps its old text.
         ' NumericUpDown.Value throws ArgumentOutOfRangeException if gncond lies outside the
         ' control's Minimum..Maximum.
+        ' The count and the options below run their handlers, which reset girrigid, gdistanziat
+        ' and gkdist, so the loaded values are kept here and used instead.
+        Dim irrigid As Integer = girrigid, distanziat As Integer = gdistanziat, kdist As Integer = gkdist
         NumericUpDown1.Value = gncond
         SetNumeroConduttori()
 
@@ -105,13 +108,13 @@ Partial Public Class frmMain
 
         ' By convention 0 means stiffened and 1 means not stiffened. gdistanziat below follows the
         ' same 0 = yes rule.
-        If girrigid = 0 Then
+        If irrigid = 0 Then
             optIrrigidSi.Checked = True
         Else
             optIrrigidNo.Checked = True
         End If
 
-        If gdistanziat = 0 Then
+        If distanziat = 0 Then
             optDistanziatoriSi.Checked = True
         Else
             optDistanziatoriNo.Checked = True
@@ -122,6 +125,7 @@ Partial Public Class frmMain
         ' gkdist 1..6 selects the matching spacer option. Any other value, such as the 0 set when
         ' there are neither stiffeners nor spacers, matches no case and leaves the previous
         ' selection checked.
+        gkdist = kdist
         Select Case gkdist
             Case Is = 1
                 opt1dist.Checked = True

@@ -61,6 +61,9 @@ Public Class TestArchivio
         Dim g = NuovoCalcolo()
         g.NuovoToolStripMenuItem.PerformClick()
         Assert.Equal("", g.txtCliente.Text)
+        ' The form shows other stiffener and spacer choices than the file holds.
+        g.NumericUpDown1.Value = 2
+        g.optIrrigidSi.Checked = True
         Assert.True(Leggi())
         g.RiempiCampi()
         Assert.Equal("Rossi", g.txtCliente.Text)
@@ -70,6 +73,10 @@ Public Class TestArchivio
         Assert.True(g.RadioButtonAl.Checked)
         Assert.Equal(2, g.NumericUpDown1.Value)
         Assert.True(g.opt3supp.Checked)
+        Assert.True(g.optIrrigidNo.Checked)
+        Assert.True(g.optDistanziatoriSi.Checked)
+        Assert.True(g.opt3dist.Checked)
+        Assert.Equal(3, gkdist)
         Assert.True(g_Salvato)
     End Sub
 
