@@ -262,6 +262,7 @@ Partial Public Class frmMain
 
     Private Sub txtH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtH.TextChanged
         galt = ValVirg(txtH.Text)
+        verifdati()
     End Sub
     Private Sub txtB_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtB.KeyPress
         g_Salvato = False
@@ -275,9 +276,10 @@ Partial Public Class frmMain
         If gd2 < glargh Then
             txtd2.Text = txtB.Text
         End If
+        verifdati()
 
     End Sub
-    Private Sub txtSigla_ReadOnlyChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSigla.ReadOnlyChanged
+    Private Sub txtSigla_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSigla.KeyPress
         g_Salvato = False
 
     End Sub
@@ -395,11 +397,13 @@ Partial Public Class frmMain
         g_Salvato = False
     End Sub
 
-    Private Sub txtd2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtd2.TextChanged
+    Private Sub txtd2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtd2.TextChanged, txtd2.Validating
         If ValVirg(txtd2.Text) >= glargh Then
             gd2 = ValVirg(txtd2.Text)
 
-        Else
+        ElseIf TypeOf e Is System.ComponentModel.CancelEventArgs Then
+            ' A value below the bar width is raised to it when the box is left, not at each
+            ' keystroke, so that a longer number can still be typed.
             txtd2.Text = txtB.Text
         End If
 

@@ -71,6 +71,16 @@ Public Class TestCalcolo
         Assert.False(Mostrato(f.txtd2))
         f.NumericUpDown1.Value = 4
         Assert.True(Mostrato(f.txtd2))
+        ' d2 below the bar width is raised to it when the user leaves the box, not while typing.
+        f.txtB.Text = "10"
+        f.txtd2.Text = "1"
+        Assert.Equal("1", f.txtd2.Text)
+        f.txtd2.Text = "12"
+        Assert.Equal(12, gd2)
+        f.txtd2.Text = "5"
+        GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtd2, {New ComponentModel.CancelEventArgs()})
+        Assert.Equal("10", f.txtd2.Text)
+        Assert.Equal(10, gd2)
         f.optOrizzontale.Checked = True
         Assert.True(gvertor)
     End Sub
