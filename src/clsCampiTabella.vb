@@ -46,13 +46,15 @@ Public Class clsCampiTabella
         Try
             Dim i As Integer = 0
             Dim dt As System.TypeCode = TypeCode.Empty
+            Dim tp As Type = Nothing
             mNome = ""
 
             For Each r As DataRow In Sch.Rows
                 If r.Item("ColumnOrdinal") = ind Then
                     mNome = r.Item("ColumnName")
                     i = r.Item("ColumnSize")
-                    dt = Type.GetTypeCode(CType(r.Item("DataType"), Type))
+                    tp = CType(r.Item("DataType"), Type)
+                    dt = Type.GetTypeCode(tp)
                     Exit For
                 End If
             Next
@@ -66,7 +68,7 @@ Public Class clsCampiTabella
                 Case TypeCode.Byte
                     mTipo = SqlDbType.TinyInt
                 Case TypeCode.Char
-                    mTipo = SqlDbType.VarChar
+                    mTipo = SqlDbType.NVarChar
                     mSize = 1
                 Case TypeCode.DateTime
                     mTipo = SqlDbType.DateTime
@@ -85,7 +87,7 @@ Public Class clsCampiTabella
                 Case TypeCode.Single
                     mTipo = SqlDbType.Real
                 Case TypeCode.String
-                    mTipo = SqlDbType.VarChar
+                    mTipo = SqlDbType.NVarChar
                     mSize = i
                 ' Unsigned types map to the signed SQL type of the same width.
                 Case TypeCode.UInt16
@@ -94,6 +96,17 @@ Public Class clsCampiTabella
                     mTipo = SqlDbType.Int
                 Case TypeCode.UInt64
                     mTipo = SqlDbType.BigInt
+                ' Binary data, GUIDs, time spans and date-time offsets have no type code of their own.
+                Case TypeCode.Object
+                    If tp Is GetType(Byte()) Then
+                        mTipo = SqlDbType.VarBinary
+                    ElseIf tp Is GetType(Guid) Then
+                        mTipo = SqlDbType.UniqueIdentifier
+                    ElseIf tp Is GetType(TimeSpan) Then
+                        mTipo = SqlDbType.Time
+                    ElseIf tp Is GetType(DateTimeOffset) Then
+                        mTipo = SqlDbType.DateTimeOffset
+                    End If
             End Select
         Catch ex As System.Exception
             MsgBox(ex.ToString(), MsgBoxStyle.Critical)

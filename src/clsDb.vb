@@ -251,6 +251,9 @@ Public Class clsDb
                                 ' Single quotes are doubled so the value stays inside its '...'
                                 ' literal, e.g. O'Brien becomes 'O''Brien'.
                                 ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = '" & CType(dr.Item(DataC.ColumnName).ToString, String).Replace("'", "''") & "'"
+                            ElseIf DataC.DataType.Name.ToUpper = "DATETIME" And Not dr.IsNull(DataC) Then
+                                ' Str takes no dates: they get a Jet literal, month first.
+                                ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = #" & CDate(dr.Item(DataC.ColumnName)).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
                             Else
                                 ' Str always uses a period as the decimal separator and puts a
                                 ' leading space before non-negative numbers, e.g. 3.5 becomes "
@@ -471,7 +474,10 @@ Public Class clsDb
 
                             ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = " & Chr(34) & wrStr & Chr(34)
                         Else
-                            If DataC.DataType.Name.ToUpper = "DATETIME" Then
+                            If DR.IsNull(DataC) Then
+                                ' CDate and CBool take no Null, so an empty field is written as NULL.
+                                ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = NULL"
+                            ElseIf DataC.DataType.Name.ToUpper = "DATETIME" Then
                                 ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = #"
                                 Dim dd As Date
                                 dd = CDate(DR.Item(DataC.ColumnName))
@@ -533,6 +539,7 @@ Public Class clsDb
     ''' <summary>
     ''' The INSERT lists the columns in the order ElencoCampiTabella gives them. The parameters are
     ''' added in that same order because OLE DB binds them by position, not by their @ names.
+    ''' The result is 0 once the row is written and -1 on an error.
     ''' </summary>
     Public Function ScriveRigaTabella(ByVal iR As Integer, ByVal NomeTabella As String) As Integer
         Dim stringa As String
@@ -603,7 +610,7 @@ Public Class clsDb
         Catch ex As Exception
 
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
-            ScriveRigaTabella = 0
+            ScriveRigaTabella = -1
         End Try
 
     End Function

@@ -23,6 +23,21 @@ Public Class TestArchivio
         t.Rows(0)("C3") = 0.5
         Assert.True(db.PutTable(t, "FIG1ICC", "BD"))
         Assert.Equal(0.5, CDbl(db.GetValue("SELECT C3 FROM FIG1ICC WHERE BD = 10", "C3")), 4)
+
+        ' A row with empty date and yes/no fields is written with NULLs; text columns take
+        ' Unicode parameters and binary ones a binary type.
+        db.ExecuteCommand("CREATE TABLE PROVA (ID INTEGER, DATA DATETIME, FATTO BOOLEAN, TESTO TEXT(50), DATI BLOB)")
+        db.ExecuteCommand("INSERT INTO PROVA (ID, DATA, FATTO) VALUES (1, '2026-12-15', 1)")
+        t = db.GetTable("SELECT ID, DATA, FATTO FROM PROVA")
+        t.Rows(0)("DATA") = DBNull.Value
+        t.Rows(0)("FATTO") = DBNull.Value
+        Dim esito As Boolean
+        Assert.Null(RispondeAlMessaggio(Sub() esito = db.PutDataRow(t.Rows(0), "PROVA", "ID"), DialogResult.OK))
+        Assert.True(esito)
+        Assert.Equal("", db.GetValue("SELECT DATA FROM PROVA", "DATA"))
+        Dim campi = db.ElencoCampiTabella("PROVA")
+        Assert.Equal(SqlDbType.NVarChar, campi(3).Tipo)
+        Assert.Equal(SqlDbType.VarBinary, campi(4).Tipo)
         db.ChiudiConnessione()
         File.Delete(copia)
     End Sub
