@@ -90,6 +90,7 @@ Public Class clsAuxStampe
             Dim FontNew As Font = New Font(fnt, s)
             While gr.MeasureString(Txt, FontNew).Width > width And s > 0.1
                 s -= 0.1F
+                FontNew.Dispose()
                 FontNew = New Font(fnt, s)
             End While
             Return FontNew
@@ -378,8 +379,11 @@ Public Class clsAuxStampe
                         ' Adding this word overflows the line, so the last line that fit is
                         ' emitted and the word starts the next line.
                         If L > Width Then
-                            Indice += 1
-                            ElencoRighe(Indice) = RigaNormale
+                            ' A first word that is too wide leaves no line before it.
+                            If RigaNormale <> "" Then
+                                Indice += 1
+                                ElencoRighe(Indice) = RigaNormale
+                            End If
                             RigaAttuale = Parole(i)
                             SZ = gr.MeasureString(RigaAttuale, FontNormale)
                             L = SZ.Width
@@ -591,6 +595,8 @@ Public Class clsAuxStampe
                 w = CSng(iWidth)
                 h = CSng(iHeight)
                 gr.DrawImage(Immagine, sx, sy, w, h)
+                ' Released at once, so the file is not left locked.
+                Immagine.Dispose()
             End If
         Catch ex As System.Exception
             MsgBox(ex.ToString(), MsgBoxStyle.Critical)

@@ -123,7 +123,7 @@ Public Class clsCellaStampa
                     Stringa = New [String]("")
                     ' The § and the character after it form a two-character code, and that
                     ' character is skipped so it is not printed.
-                    CarSpeciale.Add(Me.mTesto.Substring(i, 2))
+                    CarSpeciale.Add(Me.mTesto.Substring(i, Math.Min(2, Me.mTesto.Length - i)))
                     i = i + 1
                 Else
                     Stringa = Stringa & Me.mTesto.Substring(i, 1)

@@ -43,6 +43,7 @@ Public Class clsStampaScheda
             Dim w As Single = s.Width
             Dim h As Single = s.Height
             PaginaStampa.Graphics.DrawString(mMessaggio, f, Brushes.Black, Left, Top)
+            f.Dispose()
 
             ' The whole message goes on a single page and is not wrapped or split.
             PaginaStampa.HasMorePages = False

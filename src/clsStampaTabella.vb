@@ -45,9 +45,9 @@ Partial Public Class clsStampaTabella
             mAltRighe = hRighe
             'Larghezza colonne: applico le percentuali
             mnColonne = LColonnePerc.Length
-            ' This keeps the caller's array rather than a copy, so when AdattaLarghColonna
-            ' rewrites the last percentage, the caller's array changes too.
-            mLarghColonnePerc = LColonnePerc
+            ' A copy, so that AdattaLarghColonna rewrites the last percentage here and not in the
+            ' caller's array.
+            mLarghColonnePerc = LColonnePerc.Clone()
             ReDim Preserve mLarghColonne(mnColonne - 1)
             For i = 0 To mnColonne - 1
                 ' Assigning to an Integer rounds to the nearest whole number. With three columns
@@ -122,12 +122,11 @@ Partial Public Class clsStampaTabella
                     mIntestazione.Add(c)
                     Sinistra += mLarghColonne(iC)
                 Next
-                ' CInt rounds rather than truncates, so the rows together can exceed the space. A
-                ' height of 500 with a 40 header and 7 rows gives 460 / 7 = 65.7, rounded to 66,
-                ' for a total of 462.
-                mAltRighe = CInt((mRettContorno.Height - hIntestazione) / nRighe)
+                ' Fix truncates, so the rows together stay within the space. A height of 500 with a
+                ' 40 header and 7 rows gives 460 / 7 = 65.7, so 65, for a total of 455.
+                mAltRighe = CInt(Fix((mRettContorno.Height - hIntestazione) / nRighe))
             Else
-                mAltRighe = CInt(mRettContorno.Height / nRighe)
+                mAltRighe = CInt(Fix(mRettContorno.Height / nRighe))
             End If
             mMaxNumeroRigheInseribili = mnRighe 'Inizialmente posso inserire nRighe
             'Creo le righe e le celle
@@ -384,8 +383,12 @@ Partial Public Class clsStampaTabella
             mRighe.RemoveRange(nRighe8pa, mnRighe - nRighe8pa)
             mnRighe = mRighe.Count
             ' The height runs from the top, including any header, to the bottom of the last
-            ' remaining row. If no row remains, index -1 throws and the function returns Nothing.
-            mRettContorno.Height = mRighe(mnRighe - 1)(0).Rettangolo.Bottom - RettContorno.Top
+            ' remaining row. If no row remains, only the header stays.
+            If mnRighe > 0 Then
+                mRettContorno.Height = mRighe(mnRighe - 1)(0).Rettangolo.Bottom - RettContorno.Top
+            Else
+                mRettContorno.Height = If(mbIntestazione, mhIntestazione, 0)
+            End If
             DividiInDue = T2
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
@@ -443,10 +446,9 @@ Partial Public Class clsStampaTabella
                 mLinee = eLineeTabellaStampa.Tutte Then
                 T = mRettContorno.Top
                 B = mRettContorno.Bottom
-                ' Dividers sit at each cell's right edge in the first row and span the whole
-                ' outline, header included. If there are no rows, this throws and no text is
-                ' printed.
-                For Each ci In mRighe(0) 'Disegno le linee verticali fra le colonne basandomi sulla prima riga
+                ' Dividers sit at each cell's right edge in the first row, or in the header when no
+                ' row is left, and span the whole outline, header included.
+                For Each ci In If(mRighe.Count > 0, mRighe(0), mIntestazione) 'Disegno le linee verticali fra le colonne basandomi sulla prima riga
                     L = ci.Rettangolo.Right
                     R = L
                     Pagina.Graphics.DrawLine(Pens.Black, L, T, R, B)
@@ -617,8 +619,9 @@ Partial Public Class clsStampaTabella
         Try
             ' The counter is raised first so that the new row's index is mnRighe - 1.
             mnRighe += 1
-            ' The new height counts rows only. Eleven rows of 45 give 495, with no header added.
-            mRettContorno.Height = mnRighe * mAltRighe
+            ' The new height counts the header and the rows. Eleven rows of 45 under a 40 header
+            ' give 535.
+            mRettContorno.Height = If(mbIntestazione, mhIntestazione, 0) + mnRighe * mAltRighe
             CreaCelleRiga(mnRighe - 1)
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)

@@ -561,6 +561,8 @@ Partial Public Class frmMain
         ' on this page.
         e.HasMorePages = False
 
+        fontTitolo.Dispose() : font18.Dispose() : font12B.Dispose() : font12.Dispose() : font10.Dispose() : font11grass.Dispose()
+        oPenBlack.Dispose() : oPenRed.Dispose()
     End Sub
 
     Private Sub PrintPreviewToolStripButton_Click(sender As System.Object, e As System.EventArgs) Handles PrintPreviewToolStripButton.Click

@@ -37,6 +37,27 @@ Public Class TestStampe
         Assert.Equal(2, Pagine(doc))
         Assert.Equal(50, t2.Cella(0, 0).Rettangolo.Top)
         Assert.Equal(50 + 6 * 30, t2.Bottom)
+
+        ' A row added under a header: the outline reaches the new row.
+        t.AggiungeRiga()
+        Assert.Equal(40 + 5 * 30, t.RettContorno.Height)
+
+        ' Room for the header alone: every row moves on, and the header still prints.
+        Dim t3 As New clsStampaTabella(New Rectangle(50, 100, 600, 40 + 3 * 30), True, 40, 30, {50.0, 50.0},
+                                       clsStampaTabella.eLineeTabellaStampa.Tutte)
+        t3.RiempieIntestazione("Grandezza", "Valore")
+        t3.RiempieRiga(2, "Riga 2", "3")
+        Dim t4 As clsStampaTabella = Nothing
+        Dim avviso = RispondeAlMessaggio(Sub()
+                                             t4 = t3.DividiInDue(40 + 10)
+                                             Dim doc3 As New PrintDocument()
+                                             AddHandler doc3.PrintPage, Sub(s, e) t3.DisegnaLaTabella(e)
+                                             Pagine(doc3)
+                                         End Sub, DialogResult.OK)
+        Assert.Null(avviso)
+        Assert.Equal(0, t3.Righe.Count)
+        Assert.Equal(40, t3.RettContorno.Height)
+        Assert.Equal("Riga 2", t4.Cella(2, 0).Testo)
     End Sub
 
     ''' <summary>
