@@ -254,8 +254,8 @@ Partial Public Class frmMain
         '***inizio la stampa
         Dim oPenBlack, oPenRed As Drawing.Pen
         Dim stringa, TestoEsito As String
-        Dim YPosizione, w, w2, heigth As Single
-        Dim sy1, sy3, sy4, depp, sx1, sy, sx0, sx2 As Single 'variabili per le linee
+        Dim YPosizione, w, w2, larghCornice As Single
+        Dim xSimboli, xValori, xUnita, altCornice, sx1, xValoriProgetto, sx0, interlinea As Single 'variabili per le linee
 
         'definisco variabili fondamentali
         YPosizione = 340
@@ -269,11 +269,9 @@ Partial Public Class frmMain
 
         'Stampo il titolo-----------------------------------------------
         YPosizione = 10
-        sx0 = 15 : depp = 275 : heigth = 175  'depp larghezza foglio
-        ' DrawRectangle takes x, y, width, height, so heigth (175) is the frame's width and depp
-        ' (275) its height. The frame spans x 15–190 mm and y 10–285 mm, and 190 is the right end
-        ' used for the header line.
-        e.Graphics.DrawRectangle(oPenBlack, sx0, YPosizione, heigth, depp)
+        sx0 = 15 : altCornice = 275 : larghCornice = 175
+        ' The frame spans x 15–190 mm and y 10–285 mm; 190 is the right end of the header line.
+        e.Graphics.DrawRectangle(oPenBlack, sx0, YPosizione, larghCornice, altCornice)
 
         'stampo la stringa di intestazione
         YPosizione += 2
@@ -285,30 +283,29 @@ Partial Public Class frmMain
         e.Graphics.DrawLine(oPenBlack, 15, YPosizione, 190, YPosizione)
 
         'stampo indicazione ordine del cliente ecc ecc
-        sx2 = 5 'definisce l'interlinea delle stringhe
-        ' sy is the x of the value column and sx2 the 5 mm step between rows.
-        sy = 50 'colonna dei valori
-        YPosizione += sx2
+        interlinea = 5 'definisce l'interlinea delle stringhe
+        xValoriProgetto = 50 'colonna dei valori
+        YPosizione += interlinea
         e.Graphics.DrawString("Ordine:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(gsRifOrdine & " del " & gsDataOrdine, font10, Brushes.Black, sy, YPosizione)
-        YPosizione += sx2
+        e.Graphics.DrawString(gsRifOrdine & " del " & gsDataOrdine, font10, Brushes.Black, xValoriProgetto, YPosizione)
+        YPosizione += interlinea
         e.Graphics.DrawString("Commessa:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(gsCommessa, font10, Brushes.Black, sy, YPosizione)
-        YPosizione += sx2
+        e.Graphics.DrawString(gsCommessa, font10, Brushes.Black, xValoriProgetto, YPosizione)
+        YPosizione += interlinea
         e.Graphics.DrawString("Cliente:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(g_Cliente, font10, Brushes.Black, sy, YPosizione)
-        YPosizione += sx2
+        e.Graphics.DrawString(g_Cliente, font10, Brushes.Black, xValoriProgetto, YPosizione)
+        YPosizione += interlinea
         e.Graphics.DrawString("Impianto:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(g_Impianto, font10, Brushes.Black, sy, YPosizione)
-        YPosizione += sx2
+        e.Graphics.DrawString(g_Impianto, font10, Brushes.Black, xValoriProgetto, YPosizione)
+        YPosizione += interlinea
         e.Graphics.DrawString("Quadro:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(g_Quadro, font10, Brushes.Black, sy, YPosizione)
-        YPosizione += sx2
+        e.Graphics.DrawString(g_Quadro, font10, Brushes.Black, xValoriProgetto, YPosizione)
+        YPosizione += interlinea
         e.Graphics.DrawString("Studio tecnico:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(g_Studiot, font10, Brushes.Black, sy, YPosizione)
-        YPosizione += sx2
+        e.Graphics.DrawString(g_Studiot, font10, Brushes.Black, xValoriProgetto, YPosizione)
+        YPosizione += interlinea
         e.Graphics.DrawString("Note:", font10, Brushes.Black, 17, YPosizione)
-        e.Graphics.DrawString(gsNote, font10, Brushes.Black, sy, YPosizione)
+        e.Graphics.DrawString(gsNote, font10, Brushes.Black, xValoriProgetto, YPosizione)
         'calcolo la grafdezza dell'etichetta note
         If gsNote <> "" Then
             YPosizione += e.Graphics.MeasureString(gsNote, font10).Height
@@ -317,7 +314,7 @@ Partial Public Class frmMain
         End If
 
         'disegno una linea
-        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + heigth, YPosizione)
+        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + larghCornice, YPosizione)
         YPosizione += 2
 
         '---------------------stampa titoli verifiche
@@ -327,193 +324,193 @@ Partial Public Class frmMain
         w2 = e.Graphics.MeasureString(stringa, font11grass).Height
         ' Centres the title inside the frame. For example, a 155 mm wide string gives 15 + (175 −
         ' 155) / 2 = 25 mm.
-        sx1 = sx0 + (heigth - w) / 2
+        sx1 = sx0 + (larghCornice - w) / 2
         e.Graphics.DrawString(stringa, font11grass, Brushes.Black, sx1, YPosizione)
         YPosizione += w2 + 2
-        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + heigth, YPosizione)
+        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + larghCornice, YPosizione)
 
         '--------------------stampo dati verifiche
-        sx1 = 17 : sy1 = 125 : sy3 = 145 : sy4 = 160
+        sx1 = 17 : xSimboli = 125 : xValori = 145 : xUnita = 160
         YPosizione += 2
         e.Graphics.DrawString("Sigla sbarra", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString(CStr(gSiglaSbar), font10, Brushes.Black, sy3, YPosizione)
+        e.Graphics.DrawString(CStr(gSiglaSbar), font10, Brushes.Black, xValori, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Frequenza", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString(Format(gfreq, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("Hz", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString(Format(gfreq, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("Hz", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Corrente nominale ammissibile di breve durata", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Icw", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format((gI_k / 1000), "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("kA", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Icw", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format((gI_k / 1000), "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("kA", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Corrente nominale ammissibile di picco", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Ipk", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format((gI_p / 1000), "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("kA", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Ipk", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format((gI_p / 1000), "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("kA", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Tipo di corto circuito", font10, Brushes.Black, sx1, YPosizione)
         If gtrifase Then
-            e.Graphics.DrawString("Trifase", font10, Brushes.Black, sy3, YPosizione)
+            e.Graphics.DrawString("Trifase", font10, Brushes.Black, xValori, YPosizione)
         Else
-            e.Graphics.DrawString("Monofase", font10, Brushes.Black, sy3, YPosizione)
+            e.Graphics.DrawString("Monofase", font10, Brushes.Black, xValori, YPosizione)
         End If
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Altezza sbarra", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("H", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(galt, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("mm", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("H", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(galt, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("mm", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Spessore sbarra", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("b", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(glargh, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("mm", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("b", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(glargh, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("mm", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Numero conduttori per fase", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("n", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gncond, "#0"), font10, Brushes.Black, sy3, YPosizione)
+        e.Graphics.DrawString("n", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gncond, "#0"), font10, Brushes.Black, xValori, YPosizione)
         ' d1 is printed for two or more conductors, and d2 only for exactly four.
         If gncond > 1 Then
-            YPosizione += sx2
+            YPosizione += interlinea
             e.Graphics.DrawString("Distanza tra subconduttori", font10, Brushes.Black, sx1, YPosizione)
-            e.Graphics.DrawString("d1", font10, Brushes.Black, sy1, YPosizione)
-            e.Graphics.DrawString(Format(gd1, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-            e.Graphics.DrawString("mm", font10, Brushes.Black, sy4, YPosizione)
+            e.Graphics.DrawString("d1", font10, Brushes.Black, xSimboli, YPosizione)
+            e.Graphics.DrawString(Format(gd1, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+            e.Graphics.DrawString("mm", font10, Brushes.Black, xUnita, YPosizione)
             If gncond = 4 Then
-                YPosizione += sx2
+                YPosizione += interlinea
                 e.Graphics.DrawString("Distanza tra gruppi di subconduttori", font10, Brushes.Black, sx1, YPosizione)
-                e.Graphics.DrawString("d2", font10, Brushes.Black, sy1, YPosizione)
-                e.Graphics.DrawString(Format(gd2, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-                e.Graphics.DrawString("mm", font10, Brushes.Black, sy4, YPosizione)
+                e.Graphics.DrawString("d2", font10, Brushes.Black, xSimboli, YPosizione)
+                e.Graphics.DrawString(Format(gd2, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+                e.Graphics.DrawString("mm", font10, Brushes.Black, xUnita, YPosizione)
             End If
         End If
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Materiale conduttore", font10, Brushes.Black, sx1, YPosizione)
         If gimat = 0 Then
-            e.Graphics.DrawString("Rame", font10, Brushes.Black, sy3, YPosizione)
+            e.Graphics.DrawString("Rame", font10, Brushes.Black, xValori, YPosizione)
         Else
-            e.Graphics.DrawString("Alluminio", font10, Brushes.Black, sy3, YPosizione)
+            e.Graphics.DrawString("Alluminio", font10, Brushes.Black, xValori, YPosizione)
         End If
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Carico snervamento minimo", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Rp02", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gSy, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N/mm²", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Rp02", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gSy, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N/mm²", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Carico di rottura dei supporti", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Fn", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gFrotts, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Fn", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gFrotts, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Disposizione dei conduttori", font10, Brushes.Black, sx1, YPosizione)
         If gvertor Then
-            e.Graphics.DrawString("Orizzontali", font10, Brushes.Black, sy3, YPosizione)
+            e.Graphics.DrawString("Orizzontali", font10, Brushes.Black, xValori, YPosizione)
         Else
-            e.Graphics.DrawString("Verticali", font10, Brushes.Black, sy3, YPosizione)
+            e.Graphics.DrawString("Verticali", font10, Brushes.Black, xValori, YPosizione)
         End If
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Interasse tra le fasi", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("a", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gafasi, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("mm", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("a", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gafasi, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("mm", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Interasse tra i supporti", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("L", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gLsupp, "#0.0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("mm", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("L", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gLsupp, "#0.0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("mm", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Disposizione dei supporti", font10, Brushes.Black, sx1, YPosizione)
         Select Case gtiposupp
             Case Is = 1
-                e.Graphics.DrawString("2 appoggi", font10, Brushes.Black, sy3, YPosizione)
+                e.Graphics.DrawString("2 appoggi", font10, Brushes.Black, xValori, YPosizione)
             Case Is = 2
-                e.Graphics.DrawString("appoggio-incastro", font10, Brushes.Black, sy3, YPosizione)
+                e.Graphics.DrawString("appoggio-incastro", font10, Brushes.Black, xValori, YPosizione)
             Case Is = 3
-                e.Graphics.DrawString("2 incastri", font10, Brushes.Black, sy3, YPosizione)
+                e.Graphics.DrawString("2 incastri", font10, Brushes.Black, xValori, YPosizione)
             Case Is = 4
-                e.Graphics.DrawString("3 appoggi", font10, Brushes.Black, sy3, YPosizione)
+                e.Graphics.DrawString("3 appoggi", font10, Brushes.Black, xValori, YPosizione)
             Case Is = 5
-                e.Graphics.DrawString("4 appoggi", font10, Brushes.Black, sy3, YPosizione)
+                e.Graphics.DrawString("4 appoggi", font10, Brushes.Black, xValori, YPosizione)
         End Select
 
         ' Before a separator the position advances by one measured text height rather than the
         ' fixed 5 mm step.
         YPosizione += e.Graphics.MeasureString("2 appoggi", font10).Height
-        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + heigth, YPosizione)
+        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + larghCornice, YPosizione)
 
         YPosizione += 2
         e.Graphics.DrawString("Forza elettrodinamica tra i conduttori principali", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Fm", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gFm, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Fm", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gFm, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Forza elettrodinamica tra i subconduttori", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Fs", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gfs, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Fs", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gfs, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Massima forza sui supporti", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Fd1", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gFd1, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Fd1", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gFd1, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Minima forza sui supporti", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Fd2", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gFd2, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Fd2", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gFd2, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N", font10, Brushes.Black, xUnita, YPosizione)
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Frequenza propria dei conduttori principali", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("fc", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gfreqc, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("Hz", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("fc", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gfreqc, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("Hz", font10, Brushes.Black, xUnita, YPosizione)
 
         ' The subconductor frequency and stress rows appear only with more than one conductor per
         ' phase.
         If gncond > 1 Then
-            YPosizione += sx2
+            YPosizione += interlinea
             e.Graphics.DrawString("Frequenza propria dei subconduttori", font10, Brushes.Black, sx1, YPosizione)
-            e.Graphics.DrawString("fcs", font10, Brushes.Black, sy1, YPosizione)
-            e.Graphics.DrawString(Format(gfreqcs, "#0"), font10, Brushes.Black, sy3, YPosizione)
-            e.Graphics.DrawString("Hz", font10, Brushes.Black, sy4, YPosizione)
+            e.Graphics.DrawString("fcs", font10, Brushes.Black, xSimboli, YPosizione)
+            e.Graphics.DrawString(Format(gfreqcs, "#0"), font10, Brushes.Black, xValori, YPosizione)
+            e.Graphics.DrawString("Hz", font10, Brushes.Black, xUnita, YPosizione)
         End If
 
-        YPosizione += sx2
+        YPosizione += interlinea
         e.Graphics.DrawString("Sollecitazione di flessione nei conduttori principali", font10, Brushes.Black, sx1, YPosizione)
-        e.Graphics.DrawString("Sm", font10, Brushes.Black, sy1, YPosizione)
-        e.Graphics.DrawString(Format(gSigmam, "#0"), font10, Brushes.Black, sy3, YPosizione)
-        e.Graphics.DrawString("N/mm²", font10, Brushes.Black, sy4, YPosizione)
+        e.Graphics.DrawString("Sm", font10, Brushes.Black, xSimboli, YPosizione)
+        e.Graphics.DrawString(Format(gSigmam, "#0"), font10, Brushes.Black, xValori, YPosizione)
+        e.Graphics.DrawString("N/mm²", font10, Brushes.Black, xUnita, YPosizione)
 
         If gncond > 1 Then
-            YPosizione += sx2
+            YPosizione += interlinea
             e.Graphics.DrawString("Sollecitazione di flessione nei subconduttori", font10, Brushes.Black, sx1, YPosizione)
-            e.Graphics.DrawString("Ss", font10, Brushes.Black, sy1, YPosizione)
-            e.Graphics.DrawString(Format(gSigmas, "#0"), font10, Brushes.Black, sy3, YPosizione)
-            e.Graphics.DrawString("N/mm²", font10, Brushes.Black, sy4, YPosizione)
+            e.Graphics.DrawString("Ss", font10, Brushes.Black, xSimboli, YPosizione)
+            e.Graphics.DrawString(Format(gSigmas, "#0"), font10, Brushes.Black, xValori, YPosizione)
+            e.Graphics.DrawString("N/mm²", font10, Brushes.Black, xUnita, YPosizione)
         End If
 
         YPosizione += e.Graphics.MeasureString("AA", font10).Height
-        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + heigth, YPosizione)
+        e.Graphics.DrawLine(oPenBlack, sx0, YPosizione, sx0 + larghCornice, YPosizione)
 
         'esito verifiche finali
-        YPosizione += sx2
+        YPosizione += interlinea
         ' Passes when Sm + Ss is at most 1.5·Rp02, and an equal value counts as Positivo. Example:
         ' Sm 180, Ss 60 and Rp02 160 give 240 against 240, so Positivo.
         stringa = "Verifica: Sm + Ss = " + Format(gSigmam + gSigmas, "#0") + " N/mm²  < 1.5 Rp02 = " + Format(1.5 * gSy, "#0") + " N/mm²"
@@ -525,12 +522,12 @@ Partial Public Class frmMain
             TestoEsito = "Positivo"
         End If
 
-        e.Graphics.DrawString(TestoEsito, font11grass, Brushes.Black, sy1, YPosizione)
+        e.Graphics.DrawString(TestoEsito, font11grass, Brushes.Black, xSimboli, YPosizione)
 
         ' The subconductor check applies only with more than one conductor per phase. It passes
         ' when Ss is at most Rp02.
         If gncond > 1 Then
-            YPosizione += sx2
+            YPosizione += interlinea
             stringa = "Verifica: Ss = " + Format(gSigmas, "#0") + " N/mm²  < Rp02 = " + Format(gSy, "#0") + " N/mm²"
             e.Graphics.DrawString(stringa, font11grass, Brushes.Black, sx1, YPosizione)
 
@@ -539,13 +536,13 @@ Partial Public Class frmMain
             Else
                 TestoEsito = "Positivo"
             End If
-            e.Graphics.DrawString(TestoEsito, font11grass, Brushes.Black, sy1, YPosizione)
+            e.Graphics.DrawString(TestoEsito, font11grass, Brushes.Black, xSimboli, YPosizione)
         End If
 
         ' The support check is printed only for Fn > 0, so a zero or missing breaking load omits
         ' the line. It compares the maximum support force Fd1.
         If gFrotts > 0 Then
-            YPosizione += sx2
+            YPosizione += interlinea
             stringa = "Verifica: Fd = " + Format(gFd1, "#0") + " N  < Fn = " + Format(gFrotts, "#0") + " N"
             e.Graphics.DrawString(stringa, font11grass, Brushes.Black, sx1, YPosizione)
 
@@ -554,7 +551,7 @@ Partial Public Class frmMain
             Else
                 TestoEsito = "Positivo"
             End If
-            e.Graphics.DrawString(TestoEsito, font11grass, Brushes.Black, sy1, YPosizione)
+            e.Graphics.DrawString(TestoEsito, font11grass, Brushes.Black, xSimboli, YPosizione)
         End If
 
         ' The report is always a single page; anything drawn past the frame's bottom edge is still
