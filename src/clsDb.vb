@@ -51,7 +51,7 @@ Public Class clsDb
         Dim MyCommand As OleDbCommand
         Dim dr As OleDbDataReader
 
-        If mConnection.State = 1 Then
+        If mConnection.State = ConnectionState.Open Then
             Try
                 MyCommand = mConnection.CreateCommand
                 MyCommand.CommandText = Sql
@@ -104,7 +104,7 @@ Public Class clsDb
     Public Function GetInsieme(ByVal Sql As String) As OleDbDataReader
         Dim myOleDbCommand As OleDbCommand
 
-        If mConnection.State = 1 Then
+        If mConnection.State = ConnectionState.Open Then
 
             Try
                 myOleDbCommand = New OleDbCommand(Sql, mConnection)
@@ -142,7 +142,7 @@ Public Class clsDb
     Public Function GetInsiemeEPrimoRecord(ByVal Sql As String) As OleDbDataReader
         Dim myOleDbCommand As OleDbCommand
         Dim mydr As OleDbDataReader
-        If mConnection.State = 1 Then
+        If mConnection.State = ConnectionState.Open Then
             Try
                 myOleDbCommand = New OleDbCommand(Sql, mConnection)
 
@@ -203,7 +203,7 @@ Public Class clsDb
         End Try
     End Function
     Public Function GetTable(ByVal Sql As String) As DataTable
-        If mConnection.State = 1 Then
+        If mConnection.State = ConnectionState.Open Then
 
             Dim myOleDbCommand As OleDbCommand
             Try
@@ -234,7 +234,7 @@ Public Class clsDb
     ''' </summary>
     Public Function PutTable(ByVal Table1 As DataTable, ByVal NomeTabella As String, ByVal Chiave As String) As Boolean
         Try
-            If mConnection.State = 1 Then
+            If mConnection.State = ConnectionState.Open Then
                 For Each dr As DataRow In Table1.Rows
                     Dim DataC As DataColumn
                     Dim ComandoSQL As String
@@ -250,7 +250,7 @@ Public Class clsDb
                             If DataC.DataType.Name.ToUpper = "STRING" Then
                                 ' Single quotes are doubled so the value stays inside its '...'
                                 ' literal, e.g. O'Brien becomes 'O''Brien'.
-                                ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = '" & CType(dr.Item(DataC.ColumnName).ToString, String).Replace("'", "''") & "'"
+                                ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = '" & dr.Item(DataC.ColumnName).ToString.Replace("'", "''") & "'"
                             ElseIf DataC.DataType.Name.ToUpper = "DATETIME" And Not dr.IsNull(DataC) Then
                                 ' Str takes no dates: they get a Jet literal, month first.
                                 ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = #" & CDate(dr.Item(DataC.ColumnName)).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
@@ -266,7 +266,7 @@ Public Class clsDb
                     ' that follows is caught and returns False.
                     DataC = Table1.Columns(Chiave)
                     If DataC.DataType.Name.ToUpper = "STRING" Then
-                        ComandoSQL = ComandoSQL & " WHERE [" & Chiave & "] = '" & CType(dr.Item(DataC.ColumnName).ToString, String).Replace("'", "''") & "'"
+                        ComandoSQL = ComandoSQL & " WHERE [" & Chiave & "] = '" & dr.Item(DataC.ColumnName).ToString.Replace("'", "''") & "'"
                     Else
                         ComandoSQL = ComandoSQL & " WHERE [" & Chiave & "] = " & Str(dr.Item(DataC.ColumnName))
                     End If
@@ -449,7 +449,7 @@ Public Class clsDb
     ''' </summary>
     Public Function PutDataRow(ByVal DR As DataRow, ByVal NomeTabella As String, ByVal Chiave As String) As Boolean
         Try
-            If mConnection.State = 1 Then
+            If mConnection.State = ConnectionState.Open Then
                 Dim DataC As DataColumn
                 Dim ComandoSQL As String
                 Dim VirgolaSql As Boolean
@@ -464,15 +464,15 @@ Public Class clsDb
                         If VirgolaSql Then ComandoSQL &= "," Else VirgolaSql = True
                         If DataC.DataType.Name.ToUpper = "STRING" Then
                             Dim wrStr As String
-                            wrStr = CType(DR.Item(DataC.ColumnName).ToString, String)
+                            wrStr = DR.Item(DataC.ColumnName).ToString
                             ' A double quote in a SET value is stored as "|", so the text written
                             ' back differs from the text in the row. In the WHERE key, by
                             ' contrast, double quotes are doubled.
-                            If wrStr.Contains(Chr(34)) Then
-                                wrStr = wrStr.Replace(Chr(34), "|")
+                            If wrStr.Contains(ControlChars.Quote) Then
+                                wrStr = wrStr.Replace(ControlChars.Quote, "|")
                             End If
 
-                            ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = " & Chr(34) & wrStr & Chr(34)
+                            ComandoSQL = ComandoSQL & " [" & DataC.ColumnName & "] = " & ControlChars.Quote & wrStr & ControlChars.Quote
                         Else
                             If DR.IsNull(DataC) Then
                                 ' CDate and CBool take no Null, so an empty field is written as NULL.
@@ -506,7 +506,7 @@ Public Class clsDb
                 ' it for the WHERE clause.
                 DataC = tt.Columns(Chiave)
                 If DataC.DataType.Name.ToUpper = "STRING" Then
-                    ComandoSQL = ComandoSQL & " WHERE [" & Chiave & "] = " & Chr(34) & DR.Item(DataC.ColumnName).ToString.Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34)
+                    ComandoSQL = ComandoSQL & " WHERE [" & Chiave & "] = " & ControlChars.Quote & DR.Item(DataC.ColumnName).ToString.Replace(ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote
                 Else
                     ComandoSQL = ComandoSQL & " WHERE [" & Chiave & "] = " & Str(DR.Item(DataC.ColumnName))
                 End If
@@ -548,7 +548,7 @@ Public Class clsDb
         Try
 
 
-            stringa = ("SELECT * FROM [" & NomeTabella & "]")
+            stringa = "SELECT * FROM [" & NomeTabella & "]"
             tt = GetTable(stringa)
 
             For Each d As DataColumn In tt.Columns
@@ -624,7 +624,7 @@ Public Class clsDb
         Dim ElencoC As New List(Of clsCampiTabella)
         Dim stringasql As String
         Try
-            If mConnection.State = 1 Then
+            If mConnection.State = ConnectionState.Open Then
                 ' The table name is put in the SQL as given, without brackets, so a name with
                 ' spaces must arrive already bracketed.
                 stringasql = "SELECT * FROM " & NomeTabella
