@@ -141,7 +141,7 @@ Module Module1
     ''' curves and then linearly between them. curv and x must be ascending.
     ''' </summary>
     Public Function fintpl2(ByVal nx As Integer, ByVal ncurv As Integer, ByVal x() As Single, ByVal curv() As Single, ByVal y(,) As Single, ByVal Xs As Single, ByVal cs As Single) As Single
-        Dim iscur1, iscur2, i As Integer
+        Dim iscur1, i As Integer
         Dim y1(), y2() As Single
         Dim ys1, ys2 As Single
         iscur1 = 0

@@ -355,32 +355,32 @@ Partial Public Class clsStampaTabella
     ''' <param name="AltMax">Altezza massima disponibile</param>
     ''' <returns>Restituisce la seconda parte già riempita con i dati della tabella originale</returns>
     Public Function DividiInDue(ByVal AltMax As Integer) As clsStampaTabella
-        Dim nRighe8pa, nRigT2 As Integer
+        Dim nRighePrimaPagina As Integer
         Dim T2 As clsStampaTabella
         Try
             'Calcolo le nuove dimensioni della tabella che rimane nella prima pagina
-            nRighe8pa = 0
+            nRighePrimaPagina = 0
             ' The header stays with the first part, so its height comes out of the available
             ' space.
             AltMax = AltMax - mhIntestazione 'Tolgo l'altezza dell'intestazione
             ' Integer division keeps only whole rows. With AltMax 300, a 40 header and rows of 45,
             ' 260 \ 45 gives 5 rows that stay on this page.
-            nRighe8pa = AltMax \ mAltRighe 'Numero righe che possono stare nella pagina
+            nRighePrimaPagina = AltMax \ mAltRighe 'Numero righe che possono stare nella pagina
             'Creo la tabella T2, oggetto della soluzione
             T2 = New clsStampaTabella(mRettContorno.Left, mRettContorno.Top, mRettContorno.Width, mRettContorno.Height,
-                                      False, 0, mAltRighe, mnRighe - nRighe8pa, mLarghColonnePerc, mLinee)
+                                      False, 0, mAltRighe, mnRighe - nRighePrimaPagina, mLarghColonnePerc, mLinee)
             'Riempio la tabella T2 con le righe che non entrano nella prima pagina 
-            For iR = nRighe8pa To mnRighe - 1
+            For iR = nRighePrimaPagina To mnRighe - 1
                 For iC = 0 To mnColonne - 1
                     ' Text and formatting are copied, and row indexes restart from 0 in the new
                     ' table.
-                    T2.RiempieCella(iR - nRighe8pa, iC, mRighe(iR)(iC).Testo, mRighe(iR)(iC).FontSize,
+                    T2.RiempieCella(iR - nRighePrimaPagina, iC, mRighe(iR)(iC).Testo, mRighe(iR)(iC).FontSize,
                                         mRighe(iR)(iC).Bold, mRighe(iR)(iC).Italic, mRighe(iR)(iC).PosizioneTesto)
                 Next
             Next
             'Rimuovo le righe che sono state inserite nella seconda tabella dalla prima
             'Aggiorno le dimensioni della tabella originaria T1
-            mRighe.RemoveRange(nRighe8pa, mnRighe - nRighe8pa)
+            mRighe.RemoveRange(nRighePrimaPagina, mnRighe - nRighePrimaPagina)
             mnRighe = mRighe.Count
             ' The height runs from the top, including any header, to the bottom of the last
             ' remaining row. If no row remains, only the header stays.
