@@ -15,11 +15,7 @@ Public Class clsAuxStampe
 
     Public Shared Function ImpostaStampanteDiDefault(ByVal NomeStampante As String) As Integer
         Try
-            Dim rc As Integer
-
-            rc = SetDefaultPrinter(NomeStampante)
-
-            Return rc
+            Return SetDefaultPrinter(NomeStampante)
         Catch ex As System.Exception
             MsgBox(ex.ToString(), MsgBoxStyle.Critical)
             Return 0
@@ -455,8 +451,7 @@ Public Class clsAuxStampe
             Dim FontStile As FontStyle
             Dim fntNormale, fntPiccolo As Font
             Dim sf As SizeF
-            Dim w, Size As Single
-            Dim H As String
+            Dim w, Size, H As Single
 
             FontStile = FontStyle.Regular
             If Bold Then FontStile += FontStyle.Bold
@@ -468,10 +463,9 @@ Public Class clsAuxStampe
             fntPiccolo = New Font(fnt, Size, FontStile)
             fntNormale = New Font(fnt, FontSize, FontStile)
             sf = gr.MeasureString("A", fntNormale)
-            H = CSng(sf.Height)
+            H = sf.Height
             sf = gr.MeasureString(Testo, fntPiccolo)
             w = sf.Width
-            Size = sf.Height
             ' With a normal "A" height of 20, the text moves up 3 units.
             Y -= 0.15 * H
             gr.DrawString(Testo, fntPiccolo, Brushes.Black, X, Y)
@@ -493,8 +487,7 @@ Public Class clsAuxStampe
             Dim FontStile As FontStyle
             Dim fntNormale, fntPiccolo As Font
             Dim sf As SizeF
-            Dim w, Size As Single
-            Dim H As String
+            Dim w, Size, H As Single
 
             FontStile = FontStyle.Regular
             If Bold Then FontStile += FontStyle.Bold
@@ -509,7 +502,6 @@ Public Class clsAuxStampe
             H = sf.Height
             sf = gr.MeasureString(Testo, fntPiccolo)
             w = sf.Width
-            Size = sf.Height
             ' With a normal "A" height of 20, the text moves down 10 units.
             Y += 0.5 * H
             gr.DrawString(Testo, fntPiccolo, Brushes.Black, X, Y)
@@ -530,7 +522,7 @@ Public Class clsAuxStampe
             Dim FontStile As FontStyle
             Dim fntNormale As Font
             Dim sf As SizeF
-            Dim w, H As Single
+            Dim w As Single
 
             FontStile = FontStyle.Regular
             If Bold Then FontStile += FontStyle.Bold
@@ -541,7 +533,6 @@ Public Class clsAuxStampe
             fntNormale = New Font(fnt, FontSize, FontStile)
             sf = gr.MeasureString(Testo, fntNormale)
             w = sf.Width
-            H = sf.Height
             gr.DrawString(Testo, fntNormale, Brushes.Black, X, Y)
             Return X + w
         Catch ex As System.Exception
@@ -558,7 +549,7 @@ Public Class clsAuxStampe
             Dim FontStile As FontStyle
             Dim fntNormale As Font
             Dim sf As SizeF
-            Dim w, H As Single
+            Dim w As Single
 
             FontStile = FontStyle.Regular
             If Bold Then FontStile += FontStyle.Bold
@@ -571,7 +562,6 @@ Public Class clsAuxStampe
             fntNormale = New Font(fnt, FontSize, FontStile)
             sf = gr.MeasureString(Testo, fntNormale)
             w = sf.Width
-            H = sf.Height
             gr.DrawString(Testo, fntNormale, Brushes.Black, X, Y)
             Return X + w
         Catch ex As System.Exception
@@ -588,13 +578,7 @@ Public Class clsAuxStampe
         Try
             Dim Immagine As Image = System.Drawing.Image.FromFile(FileImmagini)
             If Not Immagine Is Nothing Then
-                Dim sx, sy As Single
-                sx = CSng(iX)
-                sy = CSng(iY)
-                Dim w, h As Single
-                w = CSng(iWidth)
-                h = CSng(iHeight)
-                gr.DrawImage(Immagine, sx, sy, w, h)
+                gr.DrawImage(Immagine, CSng(iX), CSng(iY), CSng(iWidth), CSng(iHeight))
                 ' Released at once, so the file is not left locked.
                 Immagine.Dispose()
             End If

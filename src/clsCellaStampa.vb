@@ -111,7 +111,7 @@ Public Class clsCellaStampa
             i = -1
             'per evitare che rompa per qualche carattere nascosto ?!?
             CarSpeciale.Add("§A")
-            Stringa = New [String]("")
+            Stringa = ""
             ' Each § ends the current group, so ListaTesti and CarSpeciale grow in step and group
             ' i is drawn with code i. The "§A" added first pairs with the text before any marker.
             ' For "a§^2", ListaTesti is {"a", "2"} and CarSpeciale is {"§A", "§^"}.
@@ -120,7 +120,7 @@ Public Class clsCellaStampa
                 If (Me.mTesto.Substring(i, 1) = "§") Then
                     'carattere 'speciale -> Lascio in memoria il guppo di carateri precedenti
                     ListaTesti.Add(Stringa)
-                    Stringa = New [String]("")
+                    Stringa = ""
                     ' The § and the character after it form a two-character code, and that
                     ' character is skipped so it is not printed.
                     CarSpeciale.Add(Me.mTesto.Substring(i, Math.Min(2, Me.mTesto.Length - i)))
@@ -145,7 +145,7 @@ Public Class clsCellaStampa
                 ' the index keeps texts and codes paired.
                 If (ListaTesti(i) <> "") Then
                     'prendo il gruppo, vedo il carattere precedente e il fonto che gli è associato
-                    Car2 = (CarSpeciale(i))
+                    Car2 = CarSpeciale(i)
                     ' Only "§^", "§ç" and "§G" change the style. The "§A" placeholder and any
                     ' other code print as normal text.
                     Select Case Car2
