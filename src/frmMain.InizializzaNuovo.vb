@@ -111,7 +111,7 @@ Partial Public Class frmMain
 
         verifdati()
 
-        TabControl1.SelectTab(0)
+        TabControl1.SelectTab(tbDatiGen)
 
         Loading = False
 

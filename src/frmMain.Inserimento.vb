@@ -8,8 +8,7 @@ Partial Public Class frmMain
         Dim Risposta As Integer
 
         If Not g_Salvato Then
-            Risposta = MsgBox("Salvare il calcolo prima di chiudere ?", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + _
-                        MsgBoxStyle.OkCancel)
+            Risposta = MsgBox("Salvare il calcolo prima di chiudere ?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Risposta = MsgBoxResult.Cancel Then
                 e.Cancel = True
                 Exit Sub
@@ -64,23 +63,23 @@ Partial Public Class frmMain
 
         If TabControl1.SelectedTab Is tbRisultati Then
             If Not tbRisultati.Enabled Then
-                TabControl1.SelectTab(0)
+                TabControl1.SelectTab(tbDatiGen)
                 Exit Sub
             End If
         End If
 
 
-        If TabControl1.SelectedIndex = 0 Then
+        If TabControl1.SelectedTab Is tbDatiGen Then
             ToolStripStatusLabel1.Text = "Introdurre i dati del progetto e quelli dell'impianto"
-        ElseIf TabControl1.SelectedIndex = 1 Then
+        ElseIf TabControl1.SelectedTab Is tbDatisbarra Then
             ToolStripStatusLabel1.Text = "Definire le dimensioni ed il tipo di sbarra"
-        ElseIf TabControl1.SelectedIndex = 2 Then
+        ElseIf TabControl1.SelectedTab Is tbDisposizione Then
             ToolStripStatusLabel1.Text = "Definire la disposizione e gli interassi"
-        ElseIf TabControl1.SelectedIndex = 3 Then
+        ElseIf TabControl1.SelectedTab Is tbDistanziali Then
             ToolStripStatusLabel1.Text = "Definire la configurazione dei distanziali"
-        ElseIf TabControl1.SelectedIndex = 4 Then
+        ElseIf TabControl1.SelectedTab Is tbSupporti Then
             ToolStripStatusLabel1.Text = "Definire la configurazione dei supporti"
-        ElseIf TabControl1.SelectedIndex = 5 Then
+        ElseIf TabControl1.SelectedTab Is tbRisultati Then
             ToolStripStatusLabel1.Text = "Risultati della verifica"
 
             calcIcc()
@@ -332,7 +331,7 @@ Partial Public Class frmMain
             Panel_d1.Visible = False 'ferme panel d2
             GroupBoxIrrigid.Visible = False 'ferme Irrigid
             GroupBoxDistanz.Visible = False 'ferme distanz
-            TabControl1.TabPages(3).Hide()
+            tbDistanziali.Hide()
             gkdist = 0
             tbDistanziali.Enabled = False
             If gncond <= 0 Then
