@@ -4,28 +4,11 @@ Partial Public Class frmMain
 
     'in questo modulo sono dichariate alcune variabili utili per varie operazioni
     Private mDistAcc As clsStampaAccessori
-    ''' <summary>
-    ''' Created by the field initializer, so it exists before the constructor body and
-    ''' InitializeComponent run. It is not added to the components container, so Dispose below does
-    ''' not release it.
-    ''' </summary>
     Public dts As New DataSet
-    ''' <summary>
-    ''' Same as the DataSet: created before InitializeComponent and outside the components
-    ''' container, so Dispose does not dispose it.
-    ''' </summary>
     Public bds As New BindingSource
     Dim helpfile As String = "DalnoLia.CHM"
-    ''' <summary>
-    ''' Starts as False. A Boolean field needs no explicit initial value.
-    ''' </summary>
     Private Loading As Boolean
 
-    ''' <summary>
-    ''' Field initializers such as dts and bds have already run here. Every WithEvents control below
-    ''' stays Nothing until InitializeComponent assigns it, so no control may be touched before this
-    ''' call.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -33,18 +16,11 @@ Partial Public Class frmMain
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Try/Finally makes sure the base class is disposed even if disposing one of the
-        ' components throws.
         Try
-            ' disposing is False when the call comes from the finalizer, and then other managed
-            ' objects must not be touched. components stays Nothing when the designer added
-            ' nothing that needs the container, hence the check.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' Runs on both the disposing and the finalizer path. Leaving it out would keep the
-            ' window handle and the base resources alive.
             MyBase.Dispose(disposing)
         End Try
     End Sub
@@ -52,12 +28,6 @@ Partial Public Class frmMain
     'Richiesto da Progettazione Windows Form
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Assigning a WithEvents field unhooks every Handles-clause handler from the old object and
-    ''' hooks it to the new one. Replacing one of these controls at run time therefore moves its
-    ''' event handlers with it. Friend scope lets any code in the same assembly reach the controls
-    ''' directly.
-    ''' </summary>
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -120,10 +90,6 @@ Partial Public Class frmMain
     Friend WithEvents txtCliente As System.Windows.Forms.TextBox
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
-    ''' <summary>
-    ''' This is one of two PrintDocument fields. Print and preview code must pick the right one,
-    ''' because each raises its own PrintPage events.
-    ''' </summary>
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
     Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog

@@ -1,9 +1,6 @@
 Module modVarGlob
 
     Public gsIndirizzoEtaPerPWD As String = "info@azienda.example"
-    ''' <summary>
-    ''' Defaults to 0, matching neither channel, until assigned.
-    ''' </summary>
     Public nIndirizzoEtaPerPWD As Short  'Indique quel media contactter  (1 = Mail 2 = Phone)
     Public gsServerSMTP As String = ""
     Public gsPropriaEmail As String = ""
@@ -21,9 +18,6 @@ Module modVarGlob
     Public gsProvincia As String = ""
 
 
-    ''' <summary>
-    ''' Starts as Nothing, not an empty string like the fields above.
-    ''' </summary>
     Public FileInit As String
 
     Public gsDescSerie As String
