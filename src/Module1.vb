@@ -378,7 +378,7 @@ Module Module1
     Sub calc_V(ByRef VF As Single, ByRef Vsigma As Single, ByRef Vsigmas As Single, ByRef Vr As Single, ByRef Vrs As Single)
         Dim kp As Single
         Dim kfreq, krfreq As Single
-        Dim analog1 As Object, analog2 As Single
+        Dim analog1 As Double, analog2 As Single
 
         ' kp steps with gI_k in A, using strict "<" bounds.
         If gI_k < 6000 Then
